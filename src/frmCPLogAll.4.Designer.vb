@@ -1,0 +1,4 @@
+Partial Class frmCPLogAll
+    Inherits System.Windows.Forms.Form
+
+End Class
