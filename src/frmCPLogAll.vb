@@ -8,7 +8,7 @@ Partial Public Class frmCPLogAll
     ''' query values and gLogAllText supplies the header texts. All three are read here, so they
     ''' must be set before the form loads.
     ''' </summary>
-    Private Sub frmCPLogAll_Load(sender As Object, e As EventArgs)
+    Private Sub frmCPLogAll_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' This fill runs for every report choice, before the selection and outside any Try. An
         ' exception here therefore leaves the Load handler instead of being caught below. The

@@ -1,0 +1,3 @@
+Public Class CrystalReport_CoinLog31
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

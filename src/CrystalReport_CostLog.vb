@@ -1,0 +1,3 @@
+Public Class CrystalReport_CostLog
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

@@ -1,0 +1,3 @@
+Public Class CrystalReport_EI_Discount_Single
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

@@ -1,0 +1,3 @@
+Public Class CrystalReport_FinalData_UseTime_Cs
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

@@ -1,0 +1,3 @@
+Public Class CrystalReport_FinalDate_ByDay
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

@@ -1,0 +1,3 @@
+Public Class CrystalReport_FinalDate_ByMode_Total
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

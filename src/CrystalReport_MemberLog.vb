@@ -1,0 +1,3 @@
+Public Class CrystalReport_MemberLog
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

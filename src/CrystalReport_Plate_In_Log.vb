@@ -1,0 +1,3 @@
+Public Class CrystalReport_Plate_In_Log
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

@@ -1,0 +1,3 @@
+Public Class CrystalReport_RemoteLog
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

@@ -1,0 +1,3 @@
+Public Class CrystalReport_UserData
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

@@ -1,4 +1,0 @@
-Partial Class frmCPLogAll
-    Inherits System.Windows.Forms.Form
-
-End Class
