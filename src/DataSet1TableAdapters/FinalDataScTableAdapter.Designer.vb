@@ -1,0 +1,29 @@
+Imports System.Data
+
+Namespace DataSet1TableAdapters
+
+    '''<summary>
+    '''Parking statistics per park mode (case 2): records paid in the day range.
+    '''Fills DataSet1.FinalDataSc with one SELECT on the database CD.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true),  _
+     Global.System.ComponentModel.DataObjectAttribute(true)>  _
+    Public Class FinalDataScTableAdapter
+        Inherits DataSet1TableAdapterBase
+
+        Private Const SelectText As String =
+            "SELECT ParkMode, COUNT(*) AS RecordCount, SUM(Money) AS TotalMoney, MIN(Money) AS MinMoney, MAX(Money) AS MaxMoney, " &
+            "SUM(DATEDIFF(minute, InTime, PayTime)) AS TotalMinutes " &
+            "FROM FinalData WHERE (PayTime BETWEEN @D1 AND DATEADD(d, 1, @D2)) " &
+            "GROUP BY ParkMode ORDER BY ParkMode"
+
+        <Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+        Public Overridable Function Fill(ByVal dataTable As DataSet1.FinalDataScDataTable, ByVal D1 As Date, ByVal D2 As Date) As Integer
+            Return Me.FillBySql(dataTable, SelectText,
+                Param("@D1", SqlDbType.DateTime, D1),
+                Param("@D2", SqlDbType.DateTime, D2))
+        End Function
+    End Class
+
+End Namespace
