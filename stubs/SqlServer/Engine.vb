@@ -211,50 +211,27 @@ Public Module Engine
         Return sb.ToString()
     End Function
 
+    ' The date units the project's SQL uses: DATEADD(d, ...), DATEPART(hour, ...), DATEDIFF(minute, ...).
     Function Unit(u As String) As String
         Select Case u.Trim().ToLowerInvariant()
-            Case "year", "yy", "yyyy" : Return "year"
-            Case "month", "mm", "m" : Return "month"
             Case "day", "dd", "d" : Return "day"
-            Case "week", "wk", "ww" : Return "week"
             Case "hour", "hh" : Return "hour"
             Case "minute", "mi", "n" : Return "minute"
-            Case "second", "ss", "s" : Return "second"
-            Case "dayofyear", "dy", "y" : Return "dayofyear"
-            Case "weekday", "dw" : Return "weekday"
         End Select
         Return ""
     End Function
-
-    ReadOnly PartFormat As New Dictionary(Of String, String) From {{"year", "%Y"}, {"month", "%m"}, {"day", "%d"}, {"hour", "%H"},
-        {"minute", "%M"}, {"second", "%S"}, {"dayofyear", "%j"}, {"weekday", "%w"}}
 
     Function Translate(f As String, a As List(Of String)) As String
         Select Case f
             Case "SCOPE_IDENTITY"
                 If a.Count = 1 AndAlso a(0) = "" Then Return "last_insert_rowid()"
             Case "DATEADD"
-                If a.Count <> 3 Then Return Nothing
-                Dim u = Unit(a(0)), n = a(1)
-                If u = "week" Then
-                    u = "day"
-                    n = "7 * (" & n & ")"
-                End If
-                If u = "dayofyear" OrElse u = "weekday" Then u = "day"
-                If u <> "" Then Return $"strftime('%Y-%m-%d %H:%M:%S', {a(2)}, printf('%+d {u}s', {n}))"
+                If a.Count = 3 AndAlso Unit(a(0)) = "day" Then Return $"strftime('%Y-%m-%d %H:%M:%S', {a(2)}, printf('%+d days', {a(1)}))"
             Case "DATEPART"
-                Dim fmt As String = Nothing
-                If a.Count <> 2 OrElse Not PartFormat.TryGetValue(Unit(a(0)), fmt) Then Return Nothing
-                Return If(fmt = "%w", $"(CAST(strftime('%w', {a(1)}) AS INTEGER) + 1)", $"CAST(strftime('{fmt}', {a(1)}) AS INTEGER)")
+                If a.Count = 2 AndAlso Unit(a(0)) = "hour" Then Return $"CAST(strftime('%H', {a(1)}) AS INTEGER)"
             Case "DATEDIFF"
-                If a.Count <> 3 Then Return Nothing
-                Dim x = a(1), y = a(2), u = Unit(a(0))
-                Select Case u
-                    Case "second", "minute", "hour"
-                        Dim d = If(u = "second", "", If(u = "minute", " / 60", " / 3600"))
-                        Return $"((CAST(strftime('%s', {y}) AS INTEGER){d}) - (CAST(strftime('%s', {x}) AS INTEGER){d}))"
-                    Case "day" : Return $"CAST(julianday(date({y})) - julianday(date({x})) AS INTEGER)"
-                End Select
+                ' Minute boundaries crossed, as SQL Server counts them.
+                If a.Count = 3 AndAlso Unit(a(0)) = "minute" Then Return $"((CAST(strftime('%s', {a(2)}) AS INTEGER) / 60) - (CAST(strftime('%s', {a(1)}) AS INTEGER) / 60))"
             Case "CONVERT"
                 If a.Count <> 3 OrElse a(2) <> "111" Then Return Nothing
                 Dim m = Regex.Match(a(0), "^n?(var)?char\s*(\(\s*(\d+)\s*\))?$", RegexOptions.IgnoreCase)
@@ -333,18 +310,13 @@ Public Module Engine
         Select Case m.Groups(1).Value
             Case "int", "integer" : t.Kind = K.Int : t.Size = 4
             Case "bigint" : t.Kind = K.Int : t.Size = 8
-            Case "smallint" : t.Kind = K.Int : t.Size = 2
-            Case "tinyint" : t.Kind = K.Int : t.Size = 1
             Case "bit" : t.Kind = K.Bit
             Case "decimal", "numeric"
                 t.Kind = K.Dec
                 t.Prec = If(hasA1, Math.Max(1, Math.Min(38, a1)), 18)
                 t.Scale = Math.Min(t.Prec, Val(m.Groups(3).Value))
-            Case "money" : t.Kind = K.Dec : t.Prec = 19 : t.Scale = 4
-            Case "smallmoney" : t.Kind = K.Dec : t.Prec = 10 : t.Scale = 4
-            Case "float", "double" : t.Kind = K.Flt : t.Size = 8
-            Case "real" : t.Kind = K.Flt : t.Size = 4
-            Case "datetime", "smalldatetime", "datetime2", "date" : t.Kind = K.Dt
+            Case "float" : t.Kind = K.Flt : t.Size = 8
+            Case "datetime" : t.Kind = K.Dt
             Case Else : t.Kind = K.Str : t.Size = If(hasA1 AndAlso a1 > 0 AndAlso a1 < 4000, a1 * 2, 8000)
         End Select
         Return t

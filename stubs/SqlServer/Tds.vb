@@ -1,5 +1,5 @@
 ' Stand-in for SQL Server (test use only): the TDS 7.4 side of one client connection -
-' PRELOGIN, LOGIN7, SQL batch, RPC sp_executesql, transaction requests, ATTENTION; results as tokens.
+' PRELOGIN, LOGIN7, SQL batch, RPC sp_executesql, ATTENTION; results as tokens.
 Imports System.IO
 Imports System.Net.Sockets
 Imports System.Numerics
@@ -84,7 +84,7 @@ Public Class Rd
     Function Value() As Object
         Dim type = U8()
         Select Case type
-            Case &H26, &H68, &H6D, &H6E, &H6F ' INTN, BITN, FLTN, MONEYN, DATETIMEN
+            Case &H26, &H68, &H6F ' INTN, BITN, DATETIMEN
                 U8()
                 Dim n = U8()
                 If n = 0 Then Return Nothing
@@ -92,12 +92,8 @@ Public Class Rd
                 Select Case type
                     Case &H26 : Return If(n = 1, CLng(b(0)), If(n = 2, CLng(BitConverter.ToInt16(b, 0)), If(n = 4, CLng(BitConverter.ToInt32(b, 0)), BitConverter.ToInt64(b, 0))))
                     Case &H68 : Return If(b(0) <> 0, 1L, 0L)
-                    Case &H6D : Return If(n = 4, CDbl(BitConverter.ToSingle(b, 0)), BitConverter.ToDouble(b, 0))
-                    Case &H6E : Return If(n = 4, BitConverter.ToInt32(b, 0), (CLng(BitConverter.ToInt32(b, 0)) << 32) Or BitConverter.ToUInt32(b, 4)) / 10000.0
                 End Select
-                Dim base = New DateTime(1900, 1, 1)
-                If n = 4 Then Return DateText(base.AddDays(BitConverter.ToUInt16(b, 0)).AddMinutes(BitConverter.ToUInt16(b, 2)))
-                Return DateText(base.AddDays(BitConverter.ToInt32(b, 0)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(b, 4) * 10 / 3.0)))
+                Return DateText(New DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(b, 0)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(b, 4) * 10 / 3.0)))
             Case &H6A, &H6C ' DECIMALN, NUMERICN
                 U8()
                 U8()
@@ -139,10 +135,7 @@ Public Class Rd
         If (c(3) And 4) <> 0 Then Return 65001
         If c(4) <> 0 Then Return 1252
         Select Case c(0) Or (CInt(c(1)) << 8) Or ((CInt(c(2)) And 15) << 16)
-            Case &H404, &HC04, &H1404 : Return 950
-            Case &H804, &H1004 : Return 936
-            Case &H411 : Return 932
-            Case &H412 : Return 949
+            Case &H404 : Return 950
         End Select
         Return 1252
     End Function
@@ -151,9 +144,8 @@ End Class
 Public Class Session
     ' Chinese_Taiwan_Stroke_CI_AS: LCID 0x0404 (code page 950), case/kana/width-insensitive, sort id 0.
     Shared ReadOnly Collation As Byte() = {&H4, &H4, &HD0, 0, 0}
-    Shared lastTran As Long
     ReadOnly client As TcpClient, net As NetworkStream
-    Dim db As SqliteConnection, pktSize As Integer = 4096, granted As Integer, tranId As Long
+    Dim db As SqliteConnection, pktSize As Integer = 4096, granted As Integer
 
     Sub New(c As TcpClient)
         client = c
@@ -172,7 +164,6 @@ Public Class Session
                     Case &H10 : Login(t, msg)
                     Case 1 : RunStatements(t, Encoding.Unicode.GetString(msg, HeadersEnd(msg), msg.Length - HeadersEnd(msg)), New List(Of KeyValuePair(Of String, Object)), &HFD, True)
                     Case 3 : Rpc(t, msg)
-                    Case &HE : TranMgr(t, msg)
                     Case 6 : t.Done(&H20, 0, 0) ' attention acknowledged
                     Case Else
                         t.Err("TDS message type " & type & " is not supported")
@@ -304,30 +295,6 @@ Public Class Session
             t.W.Write(If(ok, 0, 1))
             t.Done(If(ok, 0, 2) Or If(last, 0, 1), 0, 0, &HFE)
         Loop
-    End Sub
-
-    Sub TranMgr(t As Tok, m As Byte())
-        Dim kind = BitConverter.ToUInt16(m, HeadersEnd(m))
-        Try
-            Select Case kind
-                Case 5 ' begin
-                    Engine.Run(db, "BEGIN")
-                    tranId = Interlocked.Increment(lastTran)
-                    t.Env(8, New Byte() {8}.Concat(BitConverter.GetBytes(tranId)).ToArray(), {0})
-                Case 7, 8 ' commit, rollback
-                    Try
-                        Engine.Run(db, If(kind = 7, "COMMIT", "ROLLBACK"))
-                    Catch ex As SqliteException When kind = 8 ' nothing to roll back
-                    End Try
-                    t.Env(If(kind = 7, 9, 10), {0}, New Byte() {8}.Concat(BitConverter.GetBytes(tranId)).ToArray())
-                Case Else
-                    Throw New NotSupportedException("transaction request " & kind & " is not supported")
-            End Select
-            t.Done(0, 0, 0)
-        Catch ex As Exception
-            t.Err(ex.Message)
-            t.Done(2, 0, 0)
-        End Try
     End Sub
 
     ' COLMETADATA and ROW tokens of a result set.
