@@ -245,7 +245,7 @@ Public Module Engine
         Dim res As New ResultSet With {.CurCmd = CmdOf(stmt)}
         Dim origin As New List(Of String())
         Using cmd = db.CreateCommand()
-            cmd.CommandText = Rewrite(SchemaRewrite(stmt))
+            cmd.CommandText = Rewrite(stmt)
             For Each p In prms : cmd.Parameters.AddWithValue(p.Key, If(p.Value, DBNull.Value)) : Next
             Using r = cmd.ExecuteReader()
                 res.IsQuery = r.FieldCount > 0

@@ -80,7 +80,7 @@ Public Class Rd
     Function Str(chars As Integer) As String
         Return Encoding.Unicode.GetString(Bytes(chars * 2))
     End Function
-    ' Reads TYPE_INFO and value of an RPC parameter; returns Long, Double, String (datetime as text) or Byte(), Nothing for NULL.
+    ' Reads TYPE_INFO and value of an RPC parameter; returns Long, Double or String (datetime as text), Nothing for NULL.
     Function Value() As Object
         Dim type = U8()
         Select Case type
@@ -104,9 +104,8 @@ Public Class Rd
                 If sign = 0 Then mag = -mag
                 If scale = 0 AndAlso mag >= Long.MinValue AndAlso mag <= Long.MaxValue Then Return CLng(mag)
                 Return CDbl(mag) / Math.Pow(10, scale)
-            Case &HA7, &HAF, &HE7, &HEF, &HA5, &HAD ' BIGVARCHAR, BIGCHAR, NVARCHAR, NCHAR, BIGVARBINARY, BIGBINARY
-                Dim max = U16(), binary = type = &HA5 OrElse type = &HAD
-                Dim coll = If(binary, Nothing, Bytes(5))
+            Case &HA7, &HAF, &HE7, &HEF ' BIGVARCHAR, BIGCHAR, NVARCHAR, NCHAR
+                Dim max = U16(), coll = Bytes(5)
                 Dim b As Byte()
                 If max = &HFFFF Then ' PLP: total length, then chunks up to a zero-length one
                     Pos += 8
@@ -123,7 +122,6 @@ Public Class Rd
                     If n = &HFFFF Then Return Nothing
                     b = Bytes(n)
                 End If
-                If binary Then Return b
                 If type = &HE7 OrElse type = &HEF Then Return Encoding.Unicode.GetString(b)
                 Return Encoding.GetEncoding(CodePage(coll)).GetString(b)
         End Select
@@ -257,7 +255,6 @@ Public Class Session
                 Dim counted = r.IsQuery OrElse r.CurCmd <> 0
                 t.Done(more Or If(counted, &H10, 0), If(r.IsQuery, &HC1, r.CurCmd), If(counted, r.Count, 0), doneTok)
             Catch ex As Exception
-                If Environment.GetEnvironmentVariable("SQLSTUB_DEBUG") = "1" Then Console.Error.WriteLine(ex)
                 t.Err(ex.Message)
                 t.Done(2 Or If(final, 0, 1), 0, 0, doneTok)
                 Return False
