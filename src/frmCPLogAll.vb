@@ -23,10 +23,10 @@ Partial Public Class frmCPLogAll
         Catch ex As Exception
         End Try
 
-        ' Every exception raised below ends up in the empty handler at the end of the method. This
-        ' covers a Fill, a CDate or CInt conversion, SetDataSource and SetParameterValue. The
-        ' viewer then keeps the ReportSource assigned at the top of the case, with no data source
-        ' set on it.
+        ' Every exception raised below reaches the handler at the end of the method, which throws
+        ' it on out of the Load handler, as the fill above does. This covers a Fill, a CDate or
+        ' CInt conversion, SetDataSource and SetParameterValue, so a report whose data failed is
+        ' not exported as if it had none.
         Try
 
             ' Only the listed codes load anything; any other value of gReportKing leaves the
@@ -609,6 +609,7 @@ Partial Public Class frmCPLogAll
                         Text_id(0) = CrystalReport_Invoice1.ReportDefinition.ReportObjects("Text21")
                         Text_id(1) = CrystalReport_Invoice1.ReportDefinition.ReportObjects("Text23")
                         Text_id(2) = CrystalReport_Invoice1.ReportDefinition.ReportObjects("Text24")
+                        Text_id(3) = CrystalReport_Invoice1.ReportDefinition.ReportObjects("Text25")
 
                         For id = 0 To 3
                             If gLogAllText(id) <> "" Then
@@ -1264,7 +1265,7 @@ Partial Public Class frmCPLogAll
                     '電子發票統計
                     CrystalReportViewer1.ReportSource = CrystalReport_EInvoice_ByDay_ByMoney1
                     ' CDate and CInt convert the values before the call. A value that is not a
-                    ' date or a number throws here, and the outer handler ends the load with no
+                    ' date or a number throws here, and the outer handler throws it on with no
                     ' data bound. CInt rounds halves to the nearest even number: "2.5" becomes 2
                     ' and "3.5" becomes 4.
                     Me.EInvoice_ByDay_ByMoneyTableAdapter.Fill(Me.DataSet1.EInvoice_ByDay_ByMoney, CDate(gLogAllParam(0)), CDate(gLogAllParam(1)), CInt(gLogAllParam(2)), CInt(gLogAllParam(3)))
@@ -1330,6 +1331,7 @@ Partial Public Class frmCPLogAll
                     CrystalReport_CashToBox1.SetDataSource(DataSet1)
             End Select
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 

@@ -16,17 +16,18 @@ Public Class RuleTests
         ReportKeyTests.AssertRows(ProgramFixture.Export("FinalData_Detail.pdf", args), "FinalData", rows)
     End Sub
 
-    ''' <summary>A date that doesn't parse, an unknown key or an unknown format write nothing, and the program still ends.</summary>
+    ''' <summary>A date that doesn't parse, an unknown key, an unknown format or a fill that fails (an empty amount) write nothing, and the program still ends.</summary>
     <Theory>
-    <InlineData("ReMote_CoinLog", "pdf", "2026/13/45")>
-    <InlineData("NoSuchReport", "pdf", "2026/01/10")>
-    <InlineData("ReMote_CoinLog", "txt", "2026/01/10")>
-    Public Sub WritesNoFileForABadRequest(key As String, format As String, fromDate As String)
+    <InlineData("ReMote_CoinLog", "pdf", "2026/13/45", "OP1,C1")>
+    <InlineData("NoSuchReport", "pdf", "2026/01/10", "OP1,C1")>
+    <InlineData("ReMote_CoinLog", "txt", "2026/01/10", "OP1,C1")>
+    <InlineData("ReMote_EInvoiceDay_ByDay", "pdf", "2026/01/10", "50,")>
+    Public Sub WritesNoFileForABadRequest(key As String, format As String, fromDate As String, filters As String)
         Dim folder = Path.Combine(ProgramFixture.ProgramFolder, "Report")
         For Each file In Directory.GetFiles(folder)
             IO.File.Delete(file)
         Next
-        ProgramFixture.RunProgram(ReportKeyTests.Prefix, key, format, fromDate, "2026/01/20", "OP1", "C1")
+        ProgramFixture.RunProgram({ReportKeyTests.Prefix, key, format, fromDate, "2026/01/20"}.Concat(filters.Split(","c)).ToArray())
         Assert.Empty(Directory.GetFiles(folder))
     End Sub
 
