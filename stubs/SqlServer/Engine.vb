@@ -308,14 +308,12 @@ Public Module Engine
         Dim m = Regex.Match(d, "^\[?(\w+)\]?(?:\((\w+)(?:,(\d+))?\))?")
         Dim a1 As Integer, hasA1 = Integer.TryParse(m.Groups(2).Value, a1)
         Select Case m.Groups(1).Value
-            Case "int", "integer" : t.Kind = K.Int : t.Size = 4
-            Case "bigint" : t.Kind = K.Int : t.Size = 8
+            Case "int" : t.Kind = K.Int : t.Size = 4
             Case "bit" : t.Kind = K.Bit
-            Case "decimal", "numeric"
+            Case "decimal"
                 t.Kind = K.Dec
                 t.Prec = If(hasA1, Math.Max(1, Math.Min(38, a1)), 18)
                 t.Scale = Math.Min(t.Prec, Val(m.Groups(3).Value))
-            Case "float" : t.Kind = K.Flt : t.Size = 8
             Case "datetime" : t.Kind = K.Dt
             Case Else : t.Kind = K.Str : t.Size = If(hasA1 AndAlso a1 > 0 AndAlso a1 < 4000, a1 * 2, 8000)
         End Select

@@ -335,7 +335,7 @@ Public Class Session
             Case K.Int
                 Dim n = Convert.ToInt64(v, inv)
                 Dim lim = 1L << (c.Size * 8 - 1)
-                If c.Size < 8 AndAlso (n >= If(c.Size = 1, 256, lim) OrElse n < If(c.Size = 1, 0, -lim)) Then Throw New OverflowException("Arithmetic overflow converting " & n & " to a " & c.Size & "-byte integer.")
+                If c.Size < 8 AndAlso (n >= lim OrElse n < -lim) Then Throw New OverflowException("Arithmetic overflow converting " & n & " to a " & c.Size & "-byte integer.")
                 t.B(c.Size)
                 t.W.Write(BitConverter.GetBytes(n), 0, c.Size)
             Case K.Bit
@@ -344,7 +344,7 @@ Public Class Session
             Case K.Flt
                 Dim d = Convert.ToDouble(v, inv)
                 t.B(c.Size)
-                If c.Size = 4 Then t.W.Write(CSng(d)) Else t.W.Write(d)
+                t.W.Write(d)
             Case K.Dec
                 Dim d = Decimal.Round(Convert.ToDecimal(v, inv), c.Scale, MidpointRounding.AwayFromZero)
                 Dim mag = BigInteger.Abs(New BigInteger(d * CDec(Math.Pow(10, c.Scale))))
