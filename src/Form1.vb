@@ -111,7 +111,7 @@ Public Class Form1
             ' Argument layout: CommandLine(1) is the title prefix, (2) is the report key matched
             ' here, (3) is the export format read in Load, and (4) onward are the report's
             ' filters. Each case fills gLogAllText for the header lines and gLogAllParam for the
-            ' filters, and sets gReportKing, before calling UpdateCPLogAll. A key with no case
+            ' filters, and sets gReportKind, before calling UpdateCPLogAll. A key with no case
             ' exports nothing. An exception inside a case is swallowed before UpdateCPLogAll is
             ' reached, so no file is written.
             Select Case CommandLine(2)
@@ -133,7 +133,7 @@ Public Class Form1
                         ' blank rather than failing.
                         gLogAllText(2) = If(CommandLine(6), "")
 
-                        gReportKing = ValuesFieldLogType.EI_Discount_Single
+                        gReportKind = ValuesFieldLogType.EI_Discount_Single
                         UpdateCPLogAll("EI_Discount_Single")
                     Catch ex As Exception
                     End Try
@@ -147,7 +147,7 @@ Public Class Form1
                         gLogAllParam(1) = CDate(CommandLine(5)).ToString("yyyy/MM/dd")
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
                         gLogAllText(2) = ""
-                        gReportKing = ValuesFieldLogType.EI_Discount_Muitle
+                        gReportKind = ValuesFieldLogType.EI_Discount_Muitle
                         UpdateCPLogAll("EI_Discount_Mutile")
                     Catch ex As Exception
                     End Try
@@ -161,7 +161,7 @@ Public Class Form1
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
                         gLogAllText(2) = ""
 
-                        gReportKing = ValuesFieldLogType.EI_Discount_Muitle_All
+                        gReportKind = ValuesFieldLogType.EI_Discount_Muitle_All
                         UpdateCPLogAll("EI_Discount_Mutile_All")
                     Catch ex As Exception
                     End Try
@@ -175,7 +175,7 @@ Public Class Form1
                         gLogAllText(0) = CommandLine(1) & "-查詢停車場內使用者報表"
 
                         gLogAllParam(0) = "%"
-                        gReportKing = ValuesFieldLogType.IDInfo
+                        gReportKind = ValuesFieldLogType.IDInfo
                         ' The export name IDInfo differs from the key IDPaper. The output file is
                         ' named by the argument to UpdateCPLogAll, not by the report key.
                         UpdateCPLogAll("IDInfo")
@@ -192,7 +192,7 @@ Public Class Form1
                         gLogAllParam(1) = CDate(CommandLine(5)).ToString("yyyy/MM/dd")
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
-                        gReportKing = ValuesFieldLogType.UnLegalData_Detal
+                        gReportKind = ValuesFieldLogType.UnLegalData_Detal
                         UpdateCPLogAll("UnLegalData_Detail")
 
                     Catch ex As Exception
@@ -259,7 +259,7 @@ Public Class Form1
 
                         End Try
 
-                        gReportKing = ValuesFieldLogType.FinalData_Detail
+                        gReportKind = ValuesFieldLogType.FinalData_Detail
                         UpdateCPLogAll("FinalData_Detail")
 
 
@@ -274,7 +274,7 @@ Public Class Form1
                         gLogAllParam(1) = CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
-                        gReportKing = ValuesFieldLogType.FinalData_ParkLogStatistics
+                        gReportKind = ValuesFieldLogType.FinalData_ParkLogStatistics
                         UpdateCPLogAll("FinalData_ParkLogStatistics")
 
                     Catch ex As Exception
@@ -293,7 +293,7 @@ Public Class Form1
 
                         gLogAllParam(3) = CommandLine(7)
                         gLogAllText(3) = "會員代碼：" & CommandLine(7)
-                        gReportKing = ValuesFieldLogType.MemberLog
+                        gReportKind = ValuesFieldLogType.MemberLog
                         UpdateCPLogAll("MemberLog")
 
 
@@ -310,7 +310,7 @@ Public Class Form1
                         gLogAllParam(1) = CDate(CommandLine(5)).ToString("yyyy/MM/dd")
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
-                        gReportKing = ValuesFieldLogType.UnLegalData_Detal
+                        gReportKind = ValuesFieldLogType.UnLegalData_Detal
                         UpdateCPLogAll("UnLegal")
 
                     Catch ex As Exception
@@ -322,7 +322,7 @@ Public Class Form1
                         gLogAllText(0) = CommandLine(1) & "-查詢停車場內使用者報表"
 
                         gLogAllParam(0) = "%"
-                        gReportKing = ValuesFieldLogType.IDInfo
+                        gReportKind = ValuesFieldLogType.IDInfo
 
                         UpdateCPLogAll("UserData")
 
@@ -334,7 +334,7 @@ Public Class Form1
                         gLogAllText(0) = CommandLine(1) & "-查詢停車場內使用者報表(照片模式)"
 
                         gLogAllParam(0) = "%"
-                        gReportKing = ValuesFieldLogType.UserData_PhotoMode
+                        gReportKind = ValuesFieldLogType.UserData_PhotoMode
 
                         ' Exports under the name UserData, the same as Remote_UserData, so both
                         ' reports write a file of the same name.
@@ -353,7 +353,7 @@ Public Class Form1
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
 
-                        gReportKing = ValuesFieldLogType.MemberLogSc
+                        gReportKind = ValuesFieldLogType.MemberLogSc
                         UpdateCPLogAll("MemberLogSc")
 
                     Catch ex As Exception
@@ -366,7 +366,7 @@ Public Class Form1
 
                         gLogAllParam(0) = "%"
 
-                        gReportKing = ValuesFieldLogType.MemberData
+                        gReportKind = ValuesFieldLogType.MemberData
 
                         UpdateCPLogAll("MemberData")
 
@@ -384,7 +384,7 @@ Public Class Form1
                         gLogAllParam(2) = CommandLine(6)
                         gLogAllText(2) = "關帳模式：" & CommandLine(6)
 
-                        gReportKing = ValuesFieldLogType.FinalCheck_Detail
+                        gReportKind = ValuesFieldLogType.FinalCheck_Detail
                         UpdateCPLogAll("FinalCheck_Detail")
 
 
@@ -398,7 +398,7 @@ Public Class Form1
                         gLogAllParam(1) = CDate(CommandLine(5)).ToString("yyyy/MM/dd")
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
-                        gReportKing = ValuesFieldLogType.FinalDate_ByDay
+                        gReportKind = ValuesFieldLogType.FinalDate_ByDay
                         UpdateCPLogAll("FinalDate_ByDay")
 
 
@@ -413,7 +413,7 @@ Public Class Form1
                         gLogAllParam(1) = CDate(CommandLine(5)).ToString("yyyy/MM/dd")
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
-                        gReportKing = ValuesFieldLogType.FinalDate_ByDayMode
+                        gReportKind = ValuesFieldLogType.FinalDate_ByDayMode
                         UpdateCPLogAll("FinalDate_ByDay_ByMode")
 
                     Catch ex As Exception
@@ -426,7 +426,7 @@ Public Class Form1
                         gLogAllParam(1) = CDate(CommandLine(5)).ToString("yyyy/MM/dd")
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
-                        gReportKing = ValuesFieldLogType.FinalDate_ByModeTotal
+                        gReportKind = ValuesFieldLogType.FinalDate_ByModeTotal
                         UpdateCPLogAll("FinalDate_ByMode_Total")
 
                     Catch ex As Exception
@@ -439,7 +439,7 @@ Public Class Form1
                         gLogAllParam(1) = CDate(CommandLine(5)).ToString("yyyy/MM/dd")
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
-                        gReportKing = ValuesFieldLogType.FinalDate_ByMonth
+                        gReportKind = ValuesFieldLogType.FinalDate_ByMonth
                         UpdateCPLogAll("FinalDate_ByMonth")
 
 
@@ -456,7 +456,7 @@ Public Class Form1
                         gLogAllParam(2) = CommandLine(6)
                         gLogAllText(2) = "停車模式：" & CommandLine(6)
 
-                        gReportKing = ValuesFieldLogType.FinalData_LogInSc
+                        gReportKind = ValuesFieldLogType.FinalData_LogInSc
                         UpdateCPLogAll("FinalData_LogIn_Sc")
 
                     Catch ex As Exception
@@ -473,7 +473,7 @@ Public Class Form1
                         gLogAllParam(2) = CommandLine(6)
                         gLogAllText(2) = "停車模式：" & CommandLine(6)
 
-                        gReportKing = ValuesFieldLogType.FinalData_LogOutSc
+                        gReportKind = ValuesFieldLogType.FinalData_LogOutSc
                         UpdateCPLogAll("FinalData_LogOut_Sc")
 
 
@@ -501,7 +501,7 @@ Public Class Form1
                         gLogAllText(4) = "停車模式：" & CommandLine(8)
 
 
-                        gReportKing = ValuesFieldLogType.FinalData_UseTime
+                        gReportKind = ValuesFieldLogType.FinalData_UseTime
                         UpdateCPLogAll("FinalData_UseTime_Cs")
                     Catch ex As Exception
                         ' This is the only case that shows its failure to the user. Every other
@@ -523,7 +523,7 @@ Public Class Form1
                         gLogAllText(3) = "退幣代碼：" & CommandLine(7)
 
 
-                        gReportKing = ValuesFieldLogType.CoinLog
+                        gReportKind = ValuesFieldLogType.CoinLog
                         UpdateCPLogAll("CoinLog")
 
                     Catch ex As Exception
@@ -541,7 +541,7 @@ Public Class Form1
                         gLogAllText(3) = "退幣代碼：" & CommandLine(7)
 
 
-                        gReportKing = ValuesFieldLogType.CoinLog2
+                        gReportKind = ValuesFieldLogType.CoinLog2
                         UpdateCPLogAll("CoinLog2")
 
                     Catch ex As Exception
@@ -560,7 +560,7 @@ Public Class Form1
                         gLogAllText(3) = "進幣使用者代碼：" & CommandLine(7)
 
 
-                        gReportKing = ValuesFieldLogType.InsertCoinLog
+                        gReportKind = ValuesFieldLogType.InsertCoinLog
                         UpdateCPLogAll("InsertCoinLog")
 
 
@@ -580,7 +580,7 @@ Public Class Form1
                         gLogAllText(3) = "進幣使用者代碼：" & CommandLine(7)
 
 
-                        gReportKing = ValuesFieldLogType.InsertCoinLog2
+                        gReportKind = ValuesFieldLogType.InsertCoinLog2
                         UpdateCPLogAll("InsertCoinLog2")
                     Catch ex As Exception
 
@@ -595,7 +595,7 @@ Public Class Form1
                         gLogAllParam(2) = CommandLine(6)
                         gLogAllText(2) = "進幣模式：" & CommandLine(6)
 
-                        gReportKing = ValuesFieldLogType.SupplyMoneyLog
+                        gReportKind = ValuesFieldLogType.SupplyMoneyLog
                         UpdateCPLogAll("SupplyMoneyLog")
 
                     Catch ex As Exception
@@ -611,7 +611,7 @@ Public Class Form1
                         gLogAllParam(1) = CommandLine(5)
                         gLogAllText(1) = "發票序號：" & CommandLine(4) & " ~ " & CommandLine(5)
 
-                        gReportKing = ValuesFieldLogType.ReMote_Invoice
+                        gReportKind = ValuesFieldLogType.ReMote_Invoice
                         UpdateCPLogAll("ReMote_Invoice")
 
                     Catch ex As Exception
@@ -625,7 +625,7 @@ Public Class Form1
                         gLogAllParam(1) = CDate(CommandLine(5)).ToString("yyyy/MM/dd")
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
-                        gReportKing = ValuesFieldLogType.ReMote_InvoiceDay
+                        gReportKind = ValuesFieldLogType.ReMote_InvoiceDay
                         UpdateCPLogAll("ReMote_InvoiceDay")
 
                     Catch ex As Exception
@@ -639,7 +639,7 @@ Public Class Form1
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
 
-                        gReportKing = ValuesFieldLogType.ReMote_InvoiceMonth
+                        gReportKind = ValuesFieldLogType.ReMote_InvoiceMonth
                         UpdateCPLogAll("ReMote_InvoiceMonth")
 
                     Catch ex As Exception
@@ -657,7 +657,7 @@ Public Class Form1
                         gLogAllText(1) = "日期區間：" & CommandLine(4) & " ~ " & CommandLine(5)
                         gLogAllText(2) = "查詢代碼：" & CommandLine(6)
 
-                        gReportKing = ValuesFieldLogType.ReMote_PaperMoneyLog
+                        gReportKind = ValuesFieldLogType.ReMote_PaperMoneyLog
                         UpdateCPLogAll("ReMote_PaperMoneyLog")
 
                     Catch ex As Exception
@@ -673,7 +673,7 @@ Public Class Form1
                         gLogAllText(1) = "日期區間：" & CommandLine(4) & " ~ " & CommandLine(5)
                         gLogAllText(2) = "查詢代碼：" & CommandLine(6)
 
-                        gReportKing = ValuesFieldLogType.ReMote_PaperMoneyLog2
+                        gReportKind = ValuesFieldLogType.ReMote_PaperMoneyLog2
                         UpdateCPLogAll("ReMote_PaperMoneyLog2")
 
                     Catch ex As Exception
@@ -689,7 +689,7 @@ Public Class Form1
                         gLogAllParam(1) = CommandLine(5)
                         gLogAllText(1) = "日期區間：" & CommandLine(4) & " ~ " & CommandLine(5)
 
-                        gReportKing = ValuesFieldLogType.ReMote_RemoteLog
+                        gReportKind = ValuesFieldLogType.ReMote_RemoteLog
                         UpdateCPLogAll("ReMote_RemoteLog")
 
 
@@ -708,7 +708,7 @@ Public Class Form1
                         gLogAllText(2) = "查詢代碼：" & CommandLine(6)
 
 
-                        gReportKing = ValuesFieldLogType.ReMote_DisCountLog
+                        gReportKind = ValuesFieldLogType.ReMote_DisCountLog
                         UpdateCPLogAll("ReMote_DisCountLog")
 
 
@@ -730,7 +730,7 @@ Public Class Form1
                         gLogAllText(2) = "查詢代碼：" & CommandLine(6)
 
 
-                        gReportKing = ValuesFieldLogType.ReMote_TokenMoneyLog
+                        gReportKind = ValuesFieldLogType.ReMote_TokenMoneyLog
                         UpdateCPLogAll("ReMote_TokenMoneyLog")
 
                     Catch ex As Exception
@@ -743,7 +743,7 @@ Public Class Form1
                         gLogAllParam(0) = CDate(CommandLine(4).Replace("_", " ")).ToString("yyyy/MM/dd HH:mm:ss")
                         gLogAllParam(1) = CDate(CommandLine(5).Replace("_", " ")).ToString("yyyy/MM/dd HH:mm:ss")
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4).Replace("_", " ")).ToString("yyyy/MM/dd HH:mm:ss") & " ~ " & CDate(CommandLine(5).Replace("_", " ")).ToString("yyyy/MM/dd HH:mm:ss")
-                        gReportKing = ValuesFieldLogType.EInvoiceDay
+                        gReportKind = ValuesFieldLogType.EInvoiceDay
                         UpdateCPLogAll("ReMote_EInvoiceDay")
 
 
@@ -759,7 +759,7 @@ Public Class Form1
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
 
-                        gReportKing = ValuesFieldLogType.EInvoiceMonth
+                        gReportKind = ValuesFieldLogType.EInvoiceMonth
                         UpdateCPLogAll("ReMote_EInvoiceMonth")
 
                     Catch ex As Exception
@@ -774,7 +774,7 @@ Public Class Form1
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4)).ToString("yyyy/MM/dd") & " ~ " & CDate(CommandLine(5)).ToString("yyyy/MM/dd")
 
 
-                        gReportKing = ValuesFieldLogType.EInvoice_ErrLog
+                        gReportKind = ValuesFieldLogType.EInvoice_ErrLog
                         UpdateCPLogAll("ReMote_EInvoice_ErrLog")
 
 
@@ -789,7 +789,7 @@ Public Class Form1
 
                         gLogAllText(1) = "發票期別：" & CommandLine(4)
 
-                        gReportKing = ValuesFieldLogType.EInvoice_SN_State
+                        gReportKind = ValuesFieldLogType.EInvoice_SN_State
                         UpdateCPLogAll("ReMote_EInvoice_SN_State")
 
                     Catch ex As Exception
@@ -804,7 +804,7 @@ Public Class Form1
 
                         gLogAllText(1) = "日期區間：" & CommandLine(4) & " ~ " & CommandLine(5)
 
-                        gReportKing = ValuesFieldLogType.CostLog
+                        gReportKind = ValuesFieldLogType.CostLog
                         UpdateCPLogAll("ReMote_CostLog")
 
 
@@ -819,7 +819,7 @@ Public Class Form1
 
                         gLogAllText(1) = "日期區間：" & CommandLine(4) & " ~ " & CommandLine(5)
 
-                        gReportKing = ValuesFieldLogType.SurplusData
+                        gReportKind = ValuesFieldLogType.SurplusData
                         UpdateCPLogAll("ReMote_SurplusData")
 
 
@@ -836,7 +836,7 @@ Public Class Form1
                         gLogAllText(1) = "日期區間：" & CommandLine(4) & " ~ " & CommandLine(5)
                         gLogAllText(2) = "第二條件：" & CommandLine(6)
 
-                        gReportKing = ValuesFieldLogType.ReMote_DisCountLog_Net
+                        gReportKind = ValuesFieldLogType.ReMote_DisCountLog_Net
                         UpdateCPLogAll("ReMote_DisCountLog_Net")
 
 
@@ -849,7 +849,7 @@ Public Class Form1
 
                         ' No filters are set for this report, so gLogAllParam keeps whatever it
                         ' holds at start.
-                        gReportKing = ValuesFieldLogType.ReMote_Plate_In_Log
+                        gReportKind = ValuesFieldLogType.ReMote_Plate_In_Log
                         UpdateCPLogAll("ReMote_Plate_In_Log")
                     Catch ex As Exception
 
@@ -866,7 +866,7 @@ Public Class Form1
                         gLogAllParam(3) = CommandLine(7)
                         gLogAllText(2) = "金額區間：" & CommandLine(6) & " ~ " & CommandLine(7)
 
-                        gReportKing = ValuesFieldLogType.EInvoiceDay_ByDay
+                        gReportKind = ValuesFieldLogType.EInvoiceDay_ByDay
                         UpdateCPLogAll("ReMote_EInvoiceDay_ByDay")
                     Catch ex As Exception
 
@@ -880,7 +880,7 @@ Public Class Form1
                         gLogAllParam(1) = CDate(CommandLine(5).Replace("_", " ")).ToString("yyyy/MM/dd HH:mm:ss")
                         gLogAllText(1) = "日期區間：" & CDate(CommandLine(4).Replace("_", " ")).ToString("yyyy/MM/dd HH:mm:ss") & " ~ " & CDate(CommandLine(5).Replace("_", " ")).ToString("yyyy/MM/dd HH:mm:ss")
 
-                        gReportKing = ValuesFieldLogType.ReMote_CashBoxLog
+                        gReportKind = ValuesFieldLogType.ReMote_CashBoxLog
                         UpdateCPLogAll("ReMote_CashBoxLog")
 
                     Catch ex As Exception

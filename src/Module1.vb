@@ -2,7 +2,7 @@ Module Module1
     Public gLogAllParam(7) As String
     Public gLanguageMode As String
     Public gLogAllText(4) As String
-    Public gReportKing As Integer
+    Public gReportKind As Integer
     Public gLocalIP As String
     Public gParkName As String
     Public gReportMode As String

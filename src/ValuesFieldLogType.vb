@@ -1,5 +1,5 @@
 ''' <summary>
-''' Report kinds that Form1 puts in gReportKing. Each value is the case code that
+''' Report kinds that Form1 puts in gReportKind. Each value is the case code that
 ''' frmCPLogAll_Load selects on.
 ''' </summary>
 Public Enum ValuesFieldLogType

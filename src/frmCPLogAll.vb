@@ -4,7 +4,7 @@ Partial Public Class frmCPLogAll
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Load handler for the report window. gReportKing picks the report, gLogAllParam supplies the
+    ''' Load handler for the report window. gReportKind picks the report, gLogAllParam supplies the
     ''' query values and gLogAllText supplies the header texts. All three are read here, so they
     ''' must be set before the form loads.
     ''' </summary>
@@ -29,10 +29,10 @@ Partial Public Class frmCPLogAll
         ' not exported as if it had none.
         Try
 
-            ' Only the listed codes load anything; any other value of gReportKing leaves the
+            ' Only the listed codes load anything; any other value of gReportKind leaves the
             ' viewer with no ReportSource. The codes are not contiguous. Each Case matches one
             ' exact value, so their order in the list does not matter.
-            Select Case gReportKing
+            Select Case gReportKind
                 Case 1
                     ' The viewer gets the report before its data is filled and bound. A Fill that
                     ' throws leaves this report assigned without a data source.
@@ -751,7 +751,7 @@ Partial Public Class frmCPLogAll
                 Case 116
                     '每月收費現金人數統計   Back --No Use Now  Please To Case 11 
                     CrystalReportViewer1.ReportSource = CrystalReport_InvoiceByMonth1
-                    ' This case still runs whenever gReportKing is 116. It fills Invoice_ByMonth,
+                    ' This case still runs whenever gReportKind is 116. It fills Invoice_ByMonth,
                     ' not the table used by case 11.
                     Me.Invoice_ByMonthTableAdapter.Fill(Me.DataSet1.Invoice_ByMonth, gLogAllParam(0), gLogAllParam(1))
 
