@@ -33,7 +33,7 @@ Partial Public Class frmCPLogAll
             ' viewer with no ReportSource. The codes are not contiguous. Each Case matches one
             ' exact value, so their order in the list does not matter.
             Select Case gReportKind
-                Case 1
+                Case ValuesFieldLogType.FinalData_Detail
                     ' The viewer gets the report before its data is filled and bound. A Fill that
                     ' throws leaves this report assigned without a data source.
                     CrystalReportViewer1.ReportSource = CrystalReport_ParkLogAll1
@@ -91,7 +91,7 @@ Partial Public Class frmCPLogAll
                     ' this call is caught only by the outer handler.
                     CrystalReport_ParkLogAll1.SetParameterValue("HIP", gLocalIP)
 
-                Case 2
+                Case ValuesFieldLogType.FinalData_ParkLogStatistics
                     CrystalReportViewer1.ReportSource = CrystalReport_ParkLogStatistics1
 
                     ' The statistics query takes only the first two entries of gLogAllParam.
@@ -120,7 +120,7 @@ Partial Public Class frmCPLogAll
 
 
                     CrystalReport_ParkLogStatistics1.SetDataSource(DataSet1)
-                Case 3
+                Case ValuesFieldLogType.FinalCheck_Detail
                     '階段票額統計表
                     CrystalReportViewer1.ReportSource = CrystalReport_FinalCheck1
 
@@ -150,7 +150,7 @@ Partial Public Class frmCPLogAll
 
 
                     CrystalReport_FinalCheck1.SetDataSource(DataSet1)
-                Case 4
+                Case ValuesFieldLogType.MemberLog
                     CrystalReportViewer1.ReportSource = CrystalReport_MemberLog1
                     ' Each bound is turned into text at whole-second precision and parsed back, so
                     ' fractions of a second are dropped before the query runs. For example,
@@ -184,7 +184,7 @@ Partial Public Class frmCPLogAll
                     ' HIP is set after binding, as in case 1.
                     CrystalReport_MemberLog1.SetParameterValue("HIP", gLocalIP)
 
-                Case 5
+                Case ValuesFieldLogType.MemberLogSc
                     '超級使用者
 
                     'MemberLogScTableAdapter
@@ -216,7 +216,7 @@ Partial Public Class frmCPLogAll
                         End Select
                     End Try
                     CrystalReport_MemberLogSc1.SetDataSource(DataSet1)
-                Case 6
+                Case ValuesFieldLogType.IDInfo
                     '使用者資料 詳細 
                     CrystalReportViewer1.ReportSource = CrystalReport_UserData1
                     ' Case 206 fills the same UserData table with the same argument and differs
@@ -245,7 +245,7 @@ Partial Public Class frmCPLogAll
                     End Try
                     CrystalReport_UserData1.SetDataSource(DataSet1)
                     CrystalReport_UserData1.SetParameterValue("HIP", gLocalIP)
-                Case 7
+                Case ValuesFieldLogType.MemberData
                     '使用者資料 單純 
 
                     CrystalReportViewer1.ReportSource = CrystalReport_UserInfo1
@@ -270,7 +270,7 @@ Partial Public Class frmCPLogAll
                     CrystalReport_UserInfo1.SetDataSource(DataSet1)
                     CrystalReport_UserInfo1.SetParameterValue("HIP", gLocalIP)
 
-                Case 8
+                Case ValuesFieldLogType.FinalDate_ByDay
                     '入場次數統計表  舊得  暫時歸於統計
                     CrystalReportViewer1.ReportSource = CrystalReport_FinalDate_ByDay1
                     Me.FinalData_ByDayTableAdapter.Fill(Me.DataSet1.FinalData_ByDay, gLogAllParam(0), gLogAllParam(1))
@@ -298,7 +298,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_FinalDate_ByDay1.SetDataSource(DataSet1)
-                Case 9
+                Case ValuesFieldLogType.FinalDate_ByDayMode
                     '每月每日現金不同現金客戶人數
                     CrystalReportViewer1.ReportSource = CrystalReport_FinalDate_ByDay_ByMode1
                     Me.FinalData_ByDay_ByModeTableAdapter.Fill(Me.DataSet1.FinalData_ByDay_ByMode, gLogAllParam(0), gLogAllParam(1))
@@ -326,7 +326,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_FinalDate_ByDay_ByMode1.SetDataSource(DataSet1)
-                Case 10
+                Case ValuesFieldLogType.FinalDate_ByModeTotal
                     '每月現金人數總計
                     CrystalReportViewer1.ReportSource = CrystalReport_FinalDate_ByMode_Total1
                     Me.FinalData_ByModeTableAdapter.Fill(Me.DataSet1.FinalData_ByMode, gLogAllParam(0), gLogAllParam(1))
@@ -354,7 +354,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_FinalDate_ByMode_Total1.SetDataSource(DataSet1)
-                Case 11
+                Case ValuesFieldLogType.FinalDate_ByMonth
                     '每月收費現金人數統計 
                     CrystalReportViewer1.ReportSource = CrystalReport_FinalDate_ByMonth1
                     Me.FinalData_ByMonthTableAdapter.Fill(Me.DataSet1.FinalData_ByMonth, gLogAllParam(0), gLogAllParam(1))
@@ -384,7 +384,7 @@ Partial Public Class frmCPLogAll
                     CrystalReport_FinalDate_ByMonth1.SetDataSource(DataSet1)
 
 
-                Case 12
+                Case ValuesFieldLogType.FinalData_LogInSc
                     '入場統計表
 
                     CrystalReportViewer1.ReportSource = CrystalReport_FinalData_LogIn_Sc1
@@ -415,7 +415,7 @@ Partial Public Class frmCPLogAll
 
                     CrystalReport_FinalData_LogIn_Sc1.SetDataSource(DataSet1)
                 ' Code 912 is listed between 12 and 13, but it matches only the exact value 912.
-                Case 912
+                Case ValuesFieldLogType.FinalData_LogOutSc
                     '紀錄車流量和停車費用之比較統計表
                     CrystalReportViewer1.ReportSource = CrystalReport_FinalData_LogOut_Sc1
                     Me.FinalData_PayTime_CsTableAdapter.Fill(Me.DataSet1.FinalData_PayTime_Cs, gLogAllParam(0), gLogAllParam(1), gLogAllParam(2))
@@ -444,7 +444,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_FinalData_LogOut_Sc1.SetDataSource(DataSet1)
-                Case 13
+                Case ValuesFieldLogType.FinalData_UseTime
                     '使用時間來收費
                     CrystalReportViewer1.ReportSource = CrystalReport_FinalData_UseTime_Cs1
                     ' Five query values are passed, so gLogAllParam needs at least five entries
@@ -482,7 +482,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_FinalData_UseTime_Cs1.SetDataSource(DataSet1)
-                Case 14
+                Case ValuesFieldLogType.CoinLog
                     '投幣日誌
                     CrystalReportViewer1.ReportSource = CrystalReport_CoinLog1
                     Me.CoinLogTableAdapter.Fill(Me.DataSet1.CoinLog, gLogAllParam(0), gLogAllParam(1), gLogAllParam(2), gLogAllParam(3))
@@ -512,7 +512,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_CoinLog1.SetDataSource(DataSet1)
-                Case 15
+                Case ValuesFieldLogType.UnLegalData_Detal
                     '非法入侵記錄
                     CrystalReportViewer1.ReportSource = CrystalReport_UnLegal1
                     Me.UnLegalTableAdapter.Fill(Me.DataSet1.UnLegal, gLogAllParam(0), gLogAllParam(1))
@@ -541,7 +541,7 @@ Partial Public Class frmCPLogAll
 
                     CrystalReport_UnLegal1.SetDataSource(DataSet1)
                     CrystalReport_UnLegal1.SetParameterValue("HIP", gLocalIP)
-                Case 16
+                Case ValuesFieldLogType.InsertCoinLog
                     '投入鈔幣日誌 
                     CrystalReportViewer1.ReportSource = CrystalReport_InsertCoinLog1
                     Me.InsertCoinLogTableAdapter.Fill(Me.DataSet1.InsertCoinLog, gLogAllParam(0), gLogAllParam(1), gLogAllParam(2), gLogAllParam(3))
@@ -570,7 +570,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_InsertCoinLog1.SetDataSource(DataSet1)
-                Case 17
+                Case ValuesFieldLogType.SupplyMoneyLog
                     '補幣機日誌 
                     CrystalReportViewer1.ReportSource = CrystalReport_SupplyCoinLog1
                     Me.SupplyCoinLogTableAdapter.Fill(Me.DataSet1.SupplyCoinLog, gLogAllParam(0), gLogAllParam(1), gLogAllParam(2))
@@ -598,7 +598,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_SupplyCoinLog1.SetDataSource(DataSet1)
-                Case 111
+                Case ValuesFieldLogType.ReMote_Invoice
                     '發票資料
                     CrystalReportViewer1.ReportSource = CrystalReport_Invoice1
                     Me.InvoiceDataTableAdapter.Fill(Me.DataSet1.InvoiceData, gLogAllParam(0), gLogAllParam(1))
@@ -630,7 +630,7 @@ Partial Public Class frmCPLogAll
                     CrystalReport_Invoice1.SetDataSource(DataSet1)
 
 
-                Case 112
+                Case ValuesFieldLogType.ReMote_InvoiceDay
                     '發票資料複印
                     CrystalReportViewer1.ReportSource = CrystalReport_InvoiceByDate1
                     Me.InvoiceData1TableAdapter.Fill(Me.DataSet1.InvoiceData1, gLogAllParam(0), gLogAllParam(1))
@@ -659,7 +659,7 @@ Partial Public Class frmCPLogAll
 
                     CrystalReport_InvoiceByDate1.SetDataSource(DataSet1)
 
-                Case 113
+                Case ValuesFieldLogType.ReMote_PaperMoneyLog
                     '紙鈔日誌
                     CrystalReportViewer1.ReportSource = CrystalReport_PaperMoneyLog1
                     Me.PaperMoneyLogTableAdapter.Fill(Me.DataSet1.PaperMoneyLog, gLogAllParam(0), gLogAllParam(1), gLogAllParam(2))
@@ -688,7 +688,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_PaperMoneyLog1.SetDataSource(DataSet1)
-                Case 114
+                Case ValuesFieldLogType.ReMote_RemoteLog
                     '遠端開門日誌
 
                     CrystalReportViewer1.ReportSource = CrystalReport_RemoteLog1
@@ -718,7 +718,7 @@ Partial Public Class frmCPLogAll
                     End Try
                     CrystalReport_RemoteLog1.SetDataSource(DataSet1)
 
-                Case 115
+                Case ValuesFieldLogType.ReMote_DisCountLog
                     '用印章不同停車優待
                     CrystalReportViewer1.ReportSource = CrystalReport_DisCountLog1
                     Me.DisCountLogTableAdapter.Fill(Me.DataSet1.DisCountLog, gLogAllParam(0), gLogAllParam(1), gLogAllParam(2))
@@ -748,7 +748,7 @@ Partial Public Class frmCPLogAll
 
                     CrystalReport_DisCountLog1.SetDataSource(DataSet1)
 
-                Case 116
+                Case ValuesFieldLogType.ReMote_InvoiceMonth
                     '每月收費現金人數統計   Back --No Use Now  Please To Case 11 
                     CrystalReportViewer1.ReportSource = CrystalReport_InvoiceByMonth1
                     ' This case still runs whenever gReportKind is 116. It fills Invoice_ByMonth,
@@ -779,7 +779,7 @@ Partial Public Class frmCPLogAll
 
                     CrystalReport_InvoiceByMonth1.SetDataSource(DataSet1)
 
-                Case 117
+                Case ValuesFieldLogType.ReMote_TokenMoneyLog
                     '代幣硬幣日誌
                     CrystalReportViewer1.ReportSource = CrystalReport_TokenMoneyLog1
                     Me.TokenMoneyLogTableAdapter.Fill(Me.DataSet1.TokenMoneyLog, gLogAllParam(0), gLogAllParam(1), gLogAllParam(2))
@@ -808,7 +808,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_TokenMoneyLog1.SetDataSource(DataSet1)
-                Case 206
+                Case ValuesFieldLogType.UserData_PhotoMode
                     '使用者資料 詳細 + 顯示照片
                     CrystalReportViewer1.ReportSource = CrystalReport_UserData_Photo1
 
@@ -841,7 +841,7 @@ Partial Public Class frmCPLogAll
                     CrystalReport_UserData_Photo1.SetParameterValue("HIP", gLocalIP)
 
 
-                Case 301
+                Case ValuesFieldLogType.EInvoiceDay
                     '電子發票開立記錄表
                     CrystalReportViewer1.ReportSource = CrystalReport_EInvoiceLog1
 
@@ -875,7 +875,7 @@ Partial Public Class frmCPLogAll
                     CrystalReport_EInvoiceLog1.SetDataSource(DataSet1)
 
 
-                Case 302
+                Case ValuesFieldLogType.EInvoiceMonth
                     '電子發票開立記錄表
                     CrystalReportViewer1.ReportSource = CrystalReport_EInvoiceByMonth1
                     Me.EInvoiceLog_ByMonthTableAdapter.Fill(Me.DataSet1.EInvoiceLog_ByMonth, gLogAllParam(0), gLogAllParam(1))
@@ -903,7 +903,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_EInvoiceByMonth1.SetDataSource(DataSet1)
-                Case 303
+                Case ValuesFieldLogType.EInvoice_ErrLog
                     '電子發票建立異常記錄
                     CrystalReportViewer1.ReportSource = CrystalReport_EInvoice_ErrLog1
                     Me.EInvoice_ErrLogTableAdapter.Fill(Me.DataSet1.EInvoice_ErrLog, gLogAllParam(0), gLogAllParam(1))
@@ -931,7 +931,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_EInvoice_ErrLog1.SetDataSource(DataSet1)
-                Case 304
+                Case ValuesFieldLogType.EInvoice_SN_State
                     '電子發票 Info 記錄
                     CrystalReportViewer1.ReportSource = CrystalReport_EInvoiceInfo1
                     Me.EInvoiceInfoTableAdapter.Fill(Me.DataSet1.EInvoiceInfo, gLogAllParam(0))
@@ -959,7 +959,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_EInvoiceInfo1.SetDataSource(DataSet1)
-                Case 305
+                Case ValuesFieldLogType.CostLog
                     '固定費用Log 記錄
                     CrystalReportViewer1.ReportSource = CrystalReport_CostLog1
                     Me.CostLogTableAdapter.Fill(Me.DataSet1.CostLog, gLogAllParam(0), gLogAllParam(1))
@@ -988,7 +988,7 @@ Partial Public Class frmCPLogAll
 
                     CrystalReport_CostLog1.SetDataSource(DataSet1)
 
-                Case 306
+                Case ValuesFieldLogType.SurplusData
                     '停止計時器資料 
                     CrystalReportViewer1.ReportSource = CrystalReport_SurplusData1
                     Me.SurplusDataTableAdapter.Fill(Me.DataSet1.SurplusData, gLogAllParam(0), gLogAllParam(1))
@@ -1016,7 +1016,7 @@ Partial Public Class frmCPLogAll
                     End Try
                     CrystalReport_SurplusData1.SetDataSource(DataSet1)
 
-                Case 307
+                Case ValuesFieldLogType.ReMote_DisCountLog_Net
                     '用緊急停車不同停車優待 DisCountLog_Net
                     CrystalReportViewer1.ReportSource = CrystalReport_DisCountLog_Net1
                     Me.DisCountLog_NetTableAdapter.Fill(Me.DataSet1.DisCountLog_Net, gLogAllParam(0), gLogAllParam(1), gLogAllParam(2))
@@ -1046,7 +1046,7 @@ Partial Public Class frmCPLogAll
 
                     CrystalReport_DisCountLog_Net1.SetDataSource(DataSet1)
 
-                Case 308
+                Case ValuesFieldLogType.ReMote_Plate_In_Log
                     ' 車牌機 IN LOG 
                     CrystalReportViewer1.ReportSource = CrystalReport_Plate_In_Log1
                     ' No filter values are passed, although three header texts are still set from
@@ -1078,7 +1078,7 @@ Partial Public Class frmCPLogAll
 
                     CrystalReport_Plate_In_Log1.SetDataSource(DataSet1)
 
-                Case 413
+                Case ValuesFieldLogType.ReMote_PaperMoneyLog2
                     '紙鈔日誌
                     CrystalReportViewer1.ReportSource = CrystalReport_PaperMoneyLog31
                     ' PaperMoneyLog3 is separate from the PaperMoneyLog table filled by case 113,
@@ -1110,7 +1110,7 @@ Partial Public Class frmCPLogAll
 
                     CrystalReport_PaperMoneyLog31.SetDataSource(DataSet1)
 
-                Case 414
+                Case ValuesFieldLogType.CoinLog2
                     '投幣日誌
                     CrystalReportViewer1.ReportSource = CrystalReport_CoinLog31
                     ' CoinLog31 is separate from the CoinLog table used by case 14. The two cases
@@ -1143,7 +1143,7 @@ Partial Public Class frmCPLogAll
 
                     CrystalReport_CoinLog31.SetDataSource(DataSet1)
 
-                Case 416
+                Case ValuesFieldLogType.InsertCoinLog2
                     '投入鈔幣日誌 
                     CrystalReportViewer1.ReportSource = CrystalReport_InsertCoinLog3
                     ' This fills InsertCoinLog31, a different table from the InsertCoinLog3 filled
@@ -1174,7 +1174,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_InsertCoinLog3.SetDataSource(DataSet1)
-                Case 501
+                Case ValuesFieldLogType.EI_Discount_Single
                     '電子發票優惠記錄(單張)
                     CrystalReportViewer1.ReportSource = CrystalReport_EI_Discount_Single1
                     Me.EI_Discount_SingleTableAdapter.Fill(Me.DataSet1.EI_Discount_Single, gLogAllParam(0), gLogAllParam(1))
@@ -1203,7 +1203,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_EI_Discount_Single1.SetDataSource(DataSet1)
-                Case 502
+                Case ValuesFieldLogType.EI_Discount_Muitle
                     '電子發票優惠記錄(繳費)
                     CrystalReportViewer1.ReportSource = CrystalReport_EI_Discount_Mutile1
                     Me.EI_Discount_MutileTableAdapter.Fill(Me.DataSet1.EI_Discount_Mutile, gLogAllParam(0), gLogAllParam(1))
@@ -1232,7 +1232,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_EI_Discount_Mutile1.SetDataSource(DataSet1)
-                Case 503
+                Case ValuesFieldLogType.EI_Discount_Muitle_All
                     '電子發票優惠記錄(所有)
                     CrystalReportViewer1.ReportSource = CrystalReport_EI_Discount_Mutile_All1
                     Me.EI_Discount_Mutile_AllTableAdapter.Fill(Me.DataSet1.EI_Discount_Mutile_All, gLogAllParam(0), gLogAllParam(1))
@@ -1261,7 +1261,7 @@ Partial Public Class frmCPLogAll
                     End Try
 
                     CrystalReport_EI_Discount_Mutile_All1.SetDataSource(DataSet1)
-                Case 401
+                Case ValuesFieldLogType.EInvoiceDay_ByDay
                     '電子發票統計
                     CrystalReportViewer1.ReportSource = CrystalReport_EInvoice_ByDay_ByMoney1
                     ' CDate and CInt convert the values before the call. A value that is not a
@@ -1297,7 +1297,7 @@ Partial Public Class frmCPLogAll
 
                     CrystalReport_EInvoice_ByDay_ByMoney1.SetDataSource(DataSet1)
 
-                Case 309
+                Case ValuesFieldLogType.ReMote_CashBoxLog
                     CrystalReportViewer1.ReportSource = CrystalReport_CashToBox1
 
                     ' The two bounds go through CDate as in case 114, with no cut to whole
