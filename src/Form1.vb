@@ -1,7 +1,4 @@
 Imports System.Configuration
-Imports System.Drawing.Imaging
-Imports System.IO
-Imports System.Security.Cryptography
 ''' <summary>
 ''' A one-shot form. Load reads the arguments and settings, and Timer1 runs the selected report
 ''' once. UpdateCPLogAll exports that report and ends the process, and Timer2 ends it after 20
@@ -36,7 +33,7 @@ Public Class Form1
                     If i > 12 Then
                         Exit For
                     Else
-                        CommandLine(i) = Commands(i).ToString
+                        CommandLine(i) = Commands(i)
                     End If
 
                 Next
@@ -506,7 +503,7 @@ Public Class Form1
                     Catch ex As Exception
                         ' This is the only case that shows its failure to the user. Every other
                         ' case fails silently.
-                        MsgBox("hahaha" & ex.Message.ToString())
+                        MsgBox("hahaha" & ex.Message)
 
                     End Try
 

@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 Partial Public Class frmCPLogAll
     Inherits System.Windows.Forms.Form
 
@@ -15,13 +13,6 @@ Partial Public Class frmCPLogAll
         ' filled InsertCoinLog3 table is part of the DataSet1 that every case passes to its
         ' report.
         InsertCoinLog3TableAdapter.Fill(Me.DataSet1.InsertCoinLog3)
-
-        Try
-
-
-
-        Catch ex As Exception
-        End Try
 
         ' Every exception raised below reaches the handler at the end of the method, which throws
         ' it on out of the Load handler, as the fill above does. This covers a Fill, a CDate or
@@ -864,11 +855,11 @@ Partial Public Class frmCPLogAll
                                 ' Case 301 shows the exception text in all three language modes.
                                 ' For any other value of gLanguageMode nothing is shown, and
                                 ' SetDataSource still runs afterwards.
-                                MsgBox(ex.Message.ToString)
+                                MsgBox(ex.Message)
                             Case "CHS"
-                                MsgBox(ex.Message.ToString)
+                                MsgBox(ex.Message)
                             Case "EN"
-                                MsgBox(ex.Message.ToString)
+                                MsgBox(ex.Message)
 
                         End Select
                     End Try
@@ -1286,13 +1277,13 @@ Partial Public Class frmCPLogAll
                                     Text_id(id).Text = gLogAllText(id)
                                 End If
                             Catch ex As Exception
-                                MsgBox(ex.Message.ToString, vbExclamation, "訊息提示")
+                                MsgBox(ex.Message, vbExclamation, "訊息提示")
                             End Try
                         Next
                     Catch ex As Exception
                         ' A lookup that fails before the loop shows one message and skips the
                         ' header loop. SetDataSource below still runs.
-                        MsgBox(ex.Message.ToString, vbExclamation, "訊息提示")
+                        MsgBox(ex.Message, vbExclamation, "訊息提示")
                     End Try
 
                     CrystalReport_EInvoice_ByDay_ByMoney1.SetDataSource(DataSet1)
