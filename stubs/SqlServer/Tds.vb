@@ -9,17 +9,17 @@ Imports System.Threading
 Imports Microsoft.Data.Sqlite
 
 ' Token stream writer (little-endian).
-Public Class Tok
+Public Class TokenWriter
     Public ReadOnly Ms As New MemoryStream
     Public ReadOnly W As New BinaryWriter(Ms)
-    Sub B(ParamArray b As Byte())
+    Sub Put(ParamArray b As Byte())
         W.Write(b)
     End Sub
-    Shared Function BV(s As String) As Byte() ' B_VARCHAR: length in characters, then UCS-2
+    Shared Function BVarChar(s As String) As Byte() ' B_VARCHAR: length in characters, then UCS-2
         Return New Byte() {CByte(s.Length)}.Concat(Encoding.Unicode.GetBytes(s)).ToArray()
     End Function
     Function Start(token As Byte) As Long ' a token with a 2-byte length
-        B(token, 0, 0)
+        Put(token, 0, 0)
         Return Ms.Position
     End Function
     Sub Finish(start As Long)
@@ -29,7 +29,7 @@ Public Class Tok
         Ms.Position = e
     End Sub
     Sub Done(status As Integer, cmd As Integer, count As Long, Optional token As Byte = &HFD)
-        B(token)
+        Put(token)
         W.Write(CUShort(status))
         W.Write(CUShort(cmd))
         W.Write(CLng(count))
@@ -38,25 +38,25 @@ Public Class Tok
         msg = Left(msg, 4000)
         Dim s = Start(&HAA)
         W.Write(CInt(50000))
-        B(1, 16) ' state, class (16: the statement failed)
+        Put(1, 16) ' state, class (16: the statement failed)
         W.Write(CUShort(msg.Length))
-        B(Encoding.Unicode.GetBytes(msg))
-        B(BV("SQLite"))
-        B(0)
+        Put(Encoding.Unicode.GetBytes(msg))
+        Put(BVarChar("SQLite"))
+        Put(0)
         W.Write(CInt(1))
         Finish(s)
     End Sub
-    Sub Env(type As Byte, nv As Byte(), ov As Byte()) ' ENVCHANGE; values as B_VARBYTE (or B_VARCHAR from BV)
+    Sub Env(type As Byte, nv As Byte(), ov As Byte()) ' ENVCHANGE; values as B_VARBYTE (or B_VARCHAR from BVarChar)
         Dim s = Start(&HE3)
-        B(type)
-        B(nv)
-        B(ov)
+        Put(type)
+        Put(nv)
+        Put(ov)
         Finish(s)
     End Sub
 End Class
 
 ' Reader over a request message.
-Public Class Rd
+Public Class MessageReader
     Public ReadOnly M As Byte()
     Public Pos As Integer
     Sub New(m As Byte(), pos As Integer)
@@ -156,7 +156,7 @@ Public Class Session
             Do
                 Dim type As Byte, msg = ReadMessage(type)
                 If msg Is Nothing Then Exit Do
-                Dim t As New Tok
+                Dim t As New TokenWriter
                 Select Case type
                     Case &H12 : Prelogin(t)
                     Case &H10 : Login(t, msg)
@@ -222,36 +222,36 @@ Public Class Session
         Return If(n >= 4 AndAlso n <= m.Length, n, 0)
     End Function
 
-    Sub Prelogin(t As Tok) ' options VERSION 14.0.1000, ENCRYPTION 2 (not supported), INSTOPT 0, MARS 0
-        t.B(0, 0, 21, 0, 6, 1, 0, 27, 0, 1, 2, 0, 28, 0, 1, 4, 0, 29, 0, 1, &HFF, 14, 0, 3, &HE8, 0, 0, 2, 0, 0)
+    Sub Prelogin(t As TokenWriter) ' options VERSION 14.0.1000, ENCRYPTION 2 (not supported), INSTOPT 0, MARS 0
+        t.Put(0, 0, 21, 0, 6, 1, 0, 27, 0, 1, 2, 0, 28, 0, 1, 4, 0, 29, 0, 1, &HFF, 14, 0, 3, &HE8, 0, 0, 2, 0, 0)
     End Sub
 
-    Sub Login(t As Tok, m As Byte())
-        Dim r As New Rd(m, BitConverter.ToUInt16(m, 68))
+    Sub Login(t As TokenWriter, m As Byte())
+        Dim r As New MessageReader(m, BitConverter.ToUInt16(m, 68))
         Dim dbName = r.Str(BitConverter.ToUInt16(m, 70))
-        t.Env(1, Tok.BV(If(dbName = "", "CD", dbName)), Tok.BV("master"))
+        t.Env(1, TokenWriter.BVarChar(If(dbName = "", "CD", dbName)), TokenWriter.BVarChar("master"))
         t.Env(7, New Byte() {5}.Concat(Collation).ToArray(), {0})
         Dim s = t.Start(&HAD) ' LOGINACK: SQL interface, TDS 7.4, program name, version 14.0.1000
-        t.B(1, &H74, 0, 0, 4)
-        t.B(Tok.BV("SQLite stand-in"))
-        t.B(14, 0, 3, &HE8)
+        t.Put(1, &H74, 0, 0, 4)
+        t.Put(TokenWriter.BVarChar("SQLite stand-in"))
+        t.Put(14, 0, 3, &HE8)
         t.Finish(s)
         Dim size = BitConverter.ToInt32(m, 8)
         granted = Math.Max(512, Math.Min(32767, If(size = 0, 4096, size)))
-        t.Env(4, Tok.BV(granted.ToString()), Tok.BV("4096"))
+        t.Env(4, TokenWriter.BVarChar(granted.ToString()), TokenWriter.BVarChar("4096"))
         t.Done(0, 0, 0)
     End Sub
 
     ' Runs the statements of text, each answered by its result set (if any) and a DONE-type token.
-    Function RunStatements(t As Tok, text As String, prms As List(Of KeyValuePair(Of String, Object)), doneTok As Byte, final As Boolean) As Boolean
+    Function RunStatements(t As TokenWriter, text As String, prms As List(Of KeyValuePair(Of String, Object)), doneTok As Byte, final As Boolean) As Boolean
         Dim stmts = SplitTop(text, ";"c).Where(Function(x) Not IsBlank(x)).ToList()
         If stmts.Count = 0 Then t.Done(If(final, 0, 1), 0, 0, doneTok)
         For i = 0 To stmts.Count - 1
             Dim more = If(i < stmts.Count - 1 OrElse Not final, 1, 0)
             Try
-                Dim r = Engine.Exec(db, stmts(i), prms), body As New Tok
+                Dim r = Engine.Exec(db, stmts(i), prms), body As New TokenWriter
                 If r.IsQuery Then WriteResult(body, r)
-                t.B(body.Ms.ToArray())
+                t.Put(body.Ms.ToArray())
                 Dim counted = r.IsQuery OrElse r.CurCmd <> 0
                 t.Done(more Or If(counted, &H10, 0), If(r.IsQuery, &HC1, r.CurCmd), If(counted, r.Count, 0), doneTok)
             Catch ex As Exception
@@ -263,8 +263,8 @@ Public Class Session
         Return True
     End Function
 
-    Sub Rpc(t As Tok, m As Byte())
-        Dim r As New Rd(m, HeadersEnd(m))
+    Sub Rpc(t As TokenWriter, m As Byte())
+        Dim r As New MessageReader(m, HeadersEnd(m))
         Do While r.Pos < m.Length
             Dim ok = False, proc = "", prms As New List(Of KeyValuePair(Of String, Object))
             Try
@@ -288,35 +288,35 @@ Public Class Session
             Else
                 t.Err("Could not find stored procedure '" & proc & "'.")
             End If
-            t.B(&H79) ' RETURNSTATUS
+            t.Put(&H79) ' RETURNSTATUS
             t.W.Write(If(ok, 0, 1))
             t.Done(If(ok, 0, 2) Or If(last, 0, 1), 0, 0, &HFE)
         Loop
     End Sub
 
     ' COLMETADATA and ROW tokens of a result set.
-    Sub WriteResult(t As Tok, r As ResultSet)
-        t.B(&H81)
+    Sub WriteResult(t As TokenWriter, r As ResultSet)
+        t.Put(&H81)
         t.W.Write(CUShort(r.Types.Count))
         For i = 0 To r.Types.Count - 1
             Dim c = r.Types(i)
             t.W.Write(CInt(0)) ' user type
             t.W.Write(CUShort(If(c.Identity, &H11, 1))) ' nullable (+ identity)
             Select Case c.Kind
-                Case K.Int : t.B(&H26, c.Size)
-                Case K.Bit : t.B(&H68, 1)
-                Case K.Dec : t.B(&H6A, DecLen(c.Prec), c.Prec, c.Scale)
-                Case K.Flt : t.B(&H6D, c.Size)
-                Case K.Dt : t.B(&H6F, 8)
+                Case K.Int : t.Put(&H26, c.Size)
+                Case K.Bit : t.Put(&H68, 1)
+                Case K.Dec : t.Put(&H6A, DecLen(c.Prec), c.Prec, c.Scale)
+                Case K.Flt : t.Put(&H6D, c.Size)
+                Case K.Dt : t.Put(&H6F, 8)
                 Case Else
-                    t.B(&HE7)
+                    t.Put(&HE7)
                     t.W.Write(CUShort(c.Size))
-                    t.B(Collation)
+                    t.Put(Collation)
             End Select
-            t.B(Tok.BV(Left(r.Names(i), 128)))
+            t.Put(TokenWriter.BVarChar(Left(r.Names(i), 128)))
         Next
         For Each row In r.Rows
-            t.B(&HD1)
+            t.Put(&HD1)
             For i = 0 To row.Length - 1 : WriteValue(t, r.Types(i), row(i)) : Next
         Next
     End Sub
@@ -325,10 +325,10 @@ Public Class Session
         Return If(p <= 9, 5, If(p <= 19, 9, If(p <= 28, 13, 17)))
     End Function
 
-    Sub WriteValue(t As Tok, c As ColType, v As Object)
+    Sub WriteValue(t As TokenWriter, c As ColType, v As Object)
         Dim inv = Globalization.CultureInfo.InvariantCulture
         If v Is Nothing Then
-            If c.Kind = K.Str Then t.W.Write(CUShort(&HFFFF)) Else t.B(0)
+            If c.Kind = K.Str Then t.W.Write(CUShort(&HFFFF)) Else t.Put(0)
             Return
         End If
         Select Case c.Kind
@@ -336,14 +336,14 @@ Public Class Session
                 Dim n = Convert.ToInt64(v, inv)
                 Dim lim = 1L << (c.Size * 8 - 1)
                 If c.Size < 8 AndAlso (n >= lim OrElse n < -lim) Then Throw New OverflowException("Arithmetic overflow converting " & n & " to a " & c.Size & "-byte integer.")
-                t.B(c.Size)
+                t.Put(c.Size)
                 t.W.Write(BitConverter.GetBytes(n), 0, c.Size)
             Case K.Bit
                 Dim f As Boolean
-                t.B(1, If(If(TypeOf v Is String AndAlso Boolean.TryParse(v, f), f, Convert.ToDouble(v, inv) <> 0), 1, 0))
+                t.Put(1, If(If(TypeOf v Is String AndAlso Boolean.TryParse(v, f), f, Convert.ToDouble(v, inv) <> 0), 1, 0))
             Case K.Flt
                 Dim d = Convert.ToDouble(v, inv)
-                t.B(c.Size)
+                t.Put(c.Size)
                 t.W.Write(d)
             Case K.Dec
                 Dim d = Decimal.Round(Convert.ToDecimal(v, inv), c.Scale, MidpointRounding.AwayFromZero)
@@ -351,8 +351,8 @@ Public Class Session
                 If mag >= BigInteger.Pow(10, c.Prec) Then Throw New OverflowException("Arithmetic overflow converting " & d & " to decimal(" & c.Prec & "," & c.Scale & ").")
                 Dim len = DecLen(c.Prec), mb = mag.ToByteArray(), buf(len - 2) As Byte
                 Array.Copy(mb, buf, Math.Min(mb.Length, buf.Length))
-                t.B(len, If(d < 0, 0, 1))
-                t.B(buf)
+                t.Put(len, If(d < 0, 0, 1))
+                t.Put(buf)
             Case K.Dt
                 Dim d = ParseDate(v)
                 Dim days = (d.Date - New DateTime(1900, 1, 1)).Days, ticks = CLng(Math.Round(d.TimeOfDay.Ticks * 300.0 / TimeSpan.TicksPerSecond))
@@ -360,14 +360,14 @@ Public Class Session
                     days += 1
                     ticks = 0
                 End If
-                t.B(8)
+                t.Put(8)
                 t.W.Write(CInt(days))
                 t.W.Write(CUInt(ticks))
             Case Else ' nvarchar; a blob as hex text
                 Dim b = Encoding.Unicode.GetBytes(If(TypeOf v Is Byte(), "0x" & Convert.ToHexString(CType(v, Byte())), Convert.ToString(v, inv)))
                 If b.Length > 65534 Then Throw New OverflowException("value too long for a result column (" & b.Length & " bytes)")
                 t.W.Write(CUShort(b.Length))
-                t.B(b)
+                t.Put(b)
         End Select
     End Sub
 End Class
