@@ -6,7 +6,7 @@ Imports System.Text
 Imports System.Text.RegularExpressions
 Imports Microsoft.Data.Sqlite
 
-Public Enum K
+Public Enum ColumnKind
     Int
     Bit
     Dec
@@ -16,7 +16,7 @@ Public Enum K
 End Enum
 
 Public Class ColType
-    Public Kind As K, Size As Integer, Prec As Integer, Scale As Integer, Identity As Boolean
+    Public Kind As ColumnKind, Size As Integer, Prec As Integer, Scale As Integer, Identity As Boolean
 End Class
 
 Public Class ResultSet
@@ -308,14 +308,14 @@ Public Module Engine
         Dim m = Regex.Match(d, "^\[?(\w+)\]?(?:\((\w+)(?:,(\d+))?\))?")
         Dim a1 As Integer, hasA1 = Integer.TryParse(m.Groups(2).Value, a1)
         Select Case m.Groups(1).Value
-            Case "int" : t.Kind = K.Int : t.Size = 4
-            Case "bit" : t.Kind = K.Bit
+            Case "int" : t.Kind = ColumnKind.Int : t.Size = 4
+            Case "bit" : t.Kind = ColumnKind.Bit
             Case "decimal"
-                t.Kind = K.Dec
+                t.Kind = ColumnKind.Dec
                 t.Prec = If(hasA1, Math.Max(1, Math.Min(38, a1)), 18)
                 t.Scale = Math.Min(t.Prec, Val(m.Groups(3).Value))
-            Case "datetime" : t.Kind = K.Dt
-            Case Else : t.Kind = K.Str : t.Size = If(hasA1 AndAlso a1 > 0 AndAlso a1 < 4000, a1 * 2, 8000)
+            Case "datetime" : t.Kind = ColumnKind.Dt
+            Case Else : t.Kind = ColumnKind.Str : t.Size = If(hasA1 AndAlso a1 > 0 AndAlso a1 < 4000, a1 * 2, 8000)
         End Select
         Return t
     End Function
@@ -323,8 +323,8 @@ Public Module Engine
     ' Type of an expression column, from its values: text (or blob) -> nvarchar(4000), real -> float, integer -> bigint.
     Function FromValues(rows As List(Of Object()), i As Integer) As ColType
         Dim types = rows.Select(Function(r) r(i)).Where(Function(v) v IsNot Nothing).Select(Function(v) v.GetType()).Distinct().ToList()
-        If types.Count = 0 OrElse types.Contains(GetType(String)) OrElse types.Contains(GetType(Byte())) Then Return New ColType With {.Kind = K.Str, .Size = 8000}
-        Return New ColType With {.Kind = If(types.Contains(GetType(Double)), K.Flt, K.Int), .Size = 8}
+        If types.Count = 0 OrElse types.Contains(GetType(String)) OrElse types.Contains(GetType(Byte())) Then Return New ColType With {.Kind = ColumnKind.Str, .Size = 8000}
+        Return New ColType With {.Kind = If(types.Contains(GetType(Double)), ColumnKind.Flt, ColumnKind.Int), .Size = 8}
     End Function
 
     ' ---- datetime text ----

@@ -303,11 +303,11 @@ Public Class Session
             t.W.Write(CInt(0)) ' user type
             t.W.Write(CUShort(If(c.Identity, &H11, 1))) ' nullable (+ identity)
             Select Case c.Kind
-                Case K.Int : t.Put(&H26, c.Size)
-                Case K.Bit : t.Put(&H68, 1)
-                Case K.Dec : t.Put(&H6A, DecLen(c.Prec), c.Prec, c.Scale)
-                Case K.Flt : t.Put(&H6D, c.Size)
-                Case K.Dt : t.Put(&H6F, 8)
+                Case ColumnKind.Int : t.Put(&H26, c.Size)
+                Case ColumnKind.Bit : t.Put(&H68, 1)
+                Case ColumnKind.Dec : t.Put(&H6A, DecLen(c.Prec), c.Prec, c.Scale)
+                Case ColumnKind.Flt : t.Put(&H6D, c.Size)
+                Case ColumnKind.Dt : t.Put(&H6F, 8)
                 Case Else
                     t.Put(&HE7)
                     t.W.Write(CUShort(c.Size))
@@ -328,24 +328,24 @@ Public Class Session
     Sub WriteValue(t As TokenWriter, c As ColType, v As Object)
         Dim inv = Globalization.CultureInfo.InvariantCulture
         If v Is Nothing Then
-            If c.Kind = K.Str Then t.W.Write(CUShort(&HFFFF)) Else t.Put(0)
+            If c.Kind = ColumnKind.Str Then t.W.Write(CUShort(&HFFFF)) Else t.Put(0)
             Return
         End If
         Select Case c.Kind
-            Case K.Int
+            Case ColumnKind.Int
                 Dim n = Convert.ToInt64(v, inv)
                 Dim lim = 1L << (c.Size * 8 - 1)
                 If c.Size < 8 AndAlso (n >= lim OrElse n < -lim) Then Throw New OverflowException("Arithmetic overflow converting " & n & " to a " & c.Size & "-byte integer.")
                 t.Put(c.Size)
                 t.W.Write(BitConverter.GetBytes(n), 0, c.Size)
-            Case K.Bit
+            Case ColumnKind.Bit
                 Dim f As Boolean
                 t.Put(1, If(If(TypeOf v Is String AndAlso Boolean.TryParse(v, f), f, Convert.ToDouble(v, inv) <> 0), 1, 0))
-            Case K.Flt
+            Case ColumnKind.Flt
                 Dim d = Convert.ToDouble(v, inv)
                 t.Put(c.Size)
                 t.W.Write(d)
-            Case K.Dec
+            Case ColumnKind.Dec
                 Dim d = Decimal.Round(Convert.ToDecimal(v, inv), c.Scale, MidpointRounding.AwayFromZero)
                 Dim mag = BigInteger.Abs(New BigInteger(d * CDec(Math.Pow(10, c.Scale))))
                 If mag >= BigInteger.Pow(10, c.Prec) Then Throw New OverflowException("Arithmetic overflow converting " & d & " to decimal(" & c.Prec & "," & c.Scale & ").")
@@ -353,7 +353,7 @@ Public Class Session
                 Array.Copy(mb, buf, Math.Min(mb.Length, buf.Length))
                 t.Put(len, If(d < 0, 0, 1))
                 t.Put(buf)
-            Case K.Dt
+            Case ColumnKind.Dt
                 Dim d = ParseDate(v)
                 Dim days = (d.Date - New DateTime(1900, 1, 1)).Days, ticks = CLng(Math.Round(d.TimeOfDay.Ticks * 300.0 / TimeSpan.TicksPerSecond))
                 If ticks >= 300L * 86400 Then
